@@ -1,0 +1,92 @@
+''' <summary>
+''' A list of assignments whose Add, Remove and Edit write to the database as well as memory.
+''' </summary>
+Public Class AssignmentList
+    Inherits List(Of Assignment)
+
+    ''' <summary>
+    ''' Does the same as Fill. Both append the course's assignments, ordered by due date, without
+    ''' clearing the list first.
+    ''' </summary>
+    Public Sub FillForSectionNumber(ByVal sectionNumber As Course)
+
+        ' Create new assignment
+        Dim assignment As Assignment
+
+        ' Loop through each assignment list based on the course section number and add to assignmentlist
+        For Each assignment In AssignmentDB.GetAssignmentListForSectionNumber(sectionNumber)
+            MyBase.Add(assignment)
+        Next
+
+    End Sub
+
+    Public Sub Fill(ByVal course As Course)
+
+        ' Create new assignment
+        Dim assignment As Assignment
+
+        ' Loop through each assignment list based on the course section number and add to assignmentlist
+        For Each assignment In AssignmentDB.GetAssignmentListForSectionNumber(course)
+            MyBase.Add(assignment)
+        Next
+
+    End Sub
+
+    ' Saves the objects to the database
+    Public Sub Save()
+
+    End Sub
+
+    ''' <summary>
+    ''' AddAssignment writes the new ID back into the assignment. DeleteAssignment later needs that
+    ''' ID to match the row.
+    ''' </summary>
+    Public Overloads Sub Add(ByVal assignment As Assignment)
+
+        ' add new assignment to list 
+        MyBase.Add(assignment)
+
+        ' add new assignment to db 
+        AssignmentDB.AddAssignment(assignment)
+
+    End Sub
+
+    Public Overloads Sub Remove(ByVal assignment As Assignment)
+
+        ' remove assignment from list
+        MyBase.Remove(assignment)
+        ' remove assignment from db
+        AssignmentDB.DeleteAssignment(assignment)
+
+    End Sub
+
+    ''' <summary>
+    ''' The in-memory object changes only when the database update matched at least one row.
+    ''' </summary>
+    Public Overloads Sub Edit(ByVal oldAssignment As Assignment, ByVal newAssignment As Assignment)
+
+        ' Edit assignment in db
+        If (AssignmentDB.EditAssignment(oldAssignment, newAssignment)) Then
+            ' Edit assignment in list
+            oldAssignment.Update(newAssignment)
+        End If
+
+    End Sub
+
+
+    ''' <summary>
+    ''' Returns the same list after adding, so this operator also inserts the assignment into the
+    ''' database.
+    ''' </summary>
+    Public Shared Operator +(ByVal al As AssignmentList, ByVal a As Assignment) As AssignmentList
+        al.Add(a)
+            Return al
+    End Operator
+
+    Public Shared Operator -(ByVal al As AssignmentList, ByVal a As Assignment) As AssignmentList
+        al.Remove(a)
+        Return al
+    End Operator
+
+
+End Class

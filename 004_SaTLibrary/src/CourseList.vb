@@ -1,0 +1,68 @@
+''' <summary>
+''' A list of courses whose Add, Remove and Edit also write to the database. Fill only reads, and it
+''' appends rows without clearing what the list already holds.
+''' </summary>
+Public Class CourseList
+    Inherits List(Of Course)
+
+
+    ' Fills the list with values from DB
+    Public Sub Fill()
+        ' Create Course
+        Dim Course As Course
+
+        ' Loop through each course list and add to courselist
+        For Each Course In CourseDB.GetCourses()
+            MyBase.Add(Course)
+        Next
+
+    End Sub
+
+    Public Sub Save()
+
+    End Sub
+
+    Public Overloads Sub Add(ByVal course As Course)
+
+        MyBase.Add(course)
+
+        CourseDB.AddCourse(course)
+
+    End Sub
+
+    Public Overloads Sub Remove(ByVal course As Course)
+
+        ' remove course from coursess
+        MyBase.Remove(course)
+
+        ' delete course from the db
+        CourseDB.DeleteCourse(course)
+
+    End Sub
+
+    Public Overloads Sub Edit(ByVal oldCourse As Course, ByVal newCourse As Course)
+
+        ' Memory changes only when the update matched a row, so a False result leaves oldCourse as
+        ' it was.
+        If (CourseDB.EditCourse(oldCourse, newCourse)) Then
+            oldCourse.Update(newCourse)
+        End If
+    End Sub
+
+
+    ''' <summary>
+    ''' Changes and returns the same list rather than a copy, so a + c alters a and inserts c into
+    ''' the database.
+    ''' </summary>
+    Public Shared Operator +(ByVal al As CourseList, ByVal a As Course) As CourseList
+        al.Add(a)
+        Return al
+    End Operator
+
+    Public Shared Operator -(ByVal al As CourseList, ByVal a As Course) As CourseList
+        al.Remove(a)
+        Return al
+    End Operator
+
+
+End Class

@@ -1,0 +1,568 @@
+using Microsoft.VisualBasic;
+using System;
+using System.IO;
+using System.Windows.Forms;
+using Microsoft.VisualBasic.CompilerServices;
+namespace Student_Assignment_Tracker
+{
+	/// <summary>
+	/// Shared helpers over the global class and assignment arrays in modClassInfo: filling list
+	/// controls, saving and loading "~"-separated text files under "Save Files", deleting, and
+	/// finding selected records.
+	/// </summary>
+	internal sealed class modManagement
+	{
+		public static void reloadCBO(ref ComboBox cbobox)
+		{
+			try
+			{
+				cbobox.Items.Clear();
+				if (modClassInfo.gClassInfo != null)
+				{
+					int first = 0;
+					int num = modClassInfo.gClassInfo.Length - 1;
+					for (int i = first; i <= num; i++)
+					{
+						cbobox.Items.Add(modClassInfo.gClassInfo[i].strSectionNumber);
+					}
+				}
+			}
+			catch (Exception projectError)
+			{
+				ProjectData.SetProjectError(projectError);
+				Exception ex = projectError;
+				MessageBox.Show(ex.Message);
+				ProjectData.ClearProjectError();
+			}
+		}
+		public static void reloadClassListbox(ref ListBox lstbox)
+		{
+			try
+			{
+				lstbox.Items.Clear();
+				// "*" goes first as the "all classes" entry that the filters and ClassDetails
+				// treat specially.
+				lstbox.Items.Add("*");
+				if (modClassInfo.gClassInfo != null)
+				{
+					int first = 0;
+					int num = modClassInfo.gClassInfo.Length - 1;
+					for (int i = first; i <= num; i++)
+					{
+						lstbox.Items.Add(modClassInfo.gClassInfo[i].strSectionNumber);
+					}
+				}
+			}
+			catch (Exception projectError)
+			{
+				ProjectData.SetProjectError(projectError);
+				Exception ex = projectError;
+				MessageBox.Show(ex.Message);
+				ProjectData.ClearProjectError();
+			}
+		}
+		/// <summary>
+		/// Fills lstbox with "(date) title" entries, filtered by class and/or type. A null
+		/// selection or "*" in either filter means no filter on that field.
+		/// </summary>
+		public static void reloadAssignmentListbox(ref ListBox lstbox, ListBox selectedClass, ListBox selectedType)
+		{
+			try
+			{
+				checked
+				{
+					if (modClassInfo.gAssignmentInfo != null)
+					{
+						bool flag;
+						// Comparing with (object)"*" tests reference identity. It matches only the
+						// literal "*" that reloadClassListbox inserts, and works because literals
+						// are interned.
+						if (selectedClass.SelectedItem == null | selectedClass.SelectedItem == (object)"*")
+						{
+							flag = false;
+						}
+						else
+						{
+							flag = true;
+						}
+						bool flag2;
+						if (selectedType.SelectedItem == null | selectedType.SelectedItem == (object)"*")
+						{
+							flag2 = false;
+						}
+						else
+						{
+							flag2 = true;
+						}
+						// Clearing happens only when gAssignmentInfo is non-null, so with no
+						// assignments the list keeps its old items.
+						lstbox.Items.Clear();
+						if (flag && flag2)
+						{
+							int first = 0;
+							int num = modClassInfo.gAssignmentInfo.Length - 1;
+							for (int i = first; i <= num; i++)
+							{
+								// The non-short-circuit & still evaluates both comparisons on
+								// every record.
+								if (Operators.CompareString(modClassInfo.gAssignmentInfo[i].strClass, selectedClass.SelectedItem.ToString(), false) == 0 & Operators.CompareString(modClassInfo.gAssignmentInfo[i].strType, selectedType.SelectedItem.ToString(), false) == 0)
+								{
+									lstbox.Items.Add("(" + modClassInfo.gAssignmentInfo[i].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[i].strAssignmentTitle);
+								}
+							}
+						}
+						else if (flag2)
+						{
+							int first2 = 0;
+							int num2 = modClassInfo.gAssignmentInfo.Length - 1;
+							for (int j = first2; j <= num2; j++)
+							{
+								if (Operators.CompareString(modClassInfo.gAssignmentInfo[j].strType, selectedType.SelectedItem.ToString(), false) == 0)
+								{
+									lstbox.Items.Add("(" + modClassInfo.gAssignmentInfo[j].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[j].strAssignmentTitle);
+								}
+							}
+						}
+						else if (flag)
+						{
+							int first3 = 0;
+							int num3 = modClassInfo.gAssignmentInfo.Length - 1;
+							for (int k = first3; k <= num3; k++)
+							{
+								if (Operators.CompareString(modClassInfo.gAssignmentInfo[k].strClass, selectedClass.SelectedItem.ToString(), false) == 0)
+								{
+									lstbox.Items.Add("(" + modClassInfo.gAssignmentInfo[k].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[k].strAssignmentTitle);
+								}
+							}
+						}
+						else
+						{
+							int first4 = 0;
+							int num4 = modClassInfo.gAssignmentInfo.Length - 1;
+							for (int l = first4; l <= num4; l++)
+							{
+								lstbox.Items.Add("(" + modClassInfo.gAssignmentInfo[l].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[l].strAssignmentTitle);
+							}
+						}
+					}
+				}
+			}
+			catch (Exception projectError)
+			{
+				ProjectData.SetProjectError(projectError);
+				Exception ex = projectError;
+				MessageBox.Show(ex.Message);
+				ProjectData.ClearProjectError();
+			}
+		}
+		public static bool SaveToFileClass(string strFileName)
+		{
+			bool result;
+			try
+			{
+				if (!Directory.Exists("Save Files"))
+				{
+					Directory.CreateDirectory("Save Files");
+				}
+				// The path is relative to the working directory, not the executable's folder. An
+				// existing file is overwritten.
+				StreamWriter streamWriter = new StreamWriter("Save Files/" + strFileName);
+				if (modClassInfo.gClassInfo != null)
+				{
+					int first = 0;
+					int num = modClassInfo.gClassInfo.Length - 1;
+					checked
+					{
+						for (int i = first; i <= num; i++)
+						{
+							// One class per line as section~name~instructor, the order
+							// ReadFromFileClass expects.
+							streamWriter.Write(modClassInfo.gClassInfo[i].strSectionNumber);
+							streamWriter.Write("~");
+							streamWriter.Write(modClassInfo.gClassInfo[i].strClassName);
+							streamWriter.Write("~");
+							streamWriter.Write(modClassInfo.gClassInfo[i].strInstructor);
+							streamWriter.WriteLine();
+						}
+					}
+				}
+				// Close is reached only on success. If a write throws, the writer is left open
+				// until it is collected.
+				streamWriter.Close();
+				result = true;
+			}
+			catch (Exception projectError)
+			{
+				ProjectData.SetProjectError(projectError);
+				Exception ex = projectError;
+				MessageBox.Show("Error Saving\r\n" + ex.Message, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+				result = false;
+				ProjectData.ClearProjectError();
+			}
+			return result;
+		}
+		public static bool ReadFromFileClass(string strFileName)
+		{
+			bool result;
+			try
+			{
+				if (!Directory.Exists("Save Files"))
+				{
+					MessageBox.Show("Directory 'Save Files' is not detected. Make sure this folder is located in the same location as Sat.exe", "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+					result = false;
+				}
+				else if (!File.Exists("Save Files/" + strFileName))
+				{
+					MessageBox.Show(strFileName + " was not detected in 'Save Files' folder.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+					result = false;
+				}
+				else
+				{
+					StreamReader streamReader = new StreamReader("Save Files/" + strFileName);
+					// Clearing first means each loaded line rebuilds the array from scratch, and a
+					// file with no lines leaves gClassInfo null.
+					modClassInfo.gClassInfo = null;
+					while (!streamReader.EndOfStream)
+					{
+						string text = streamReader.ReadLine();
+						checked
+						{
+							if (modClassInfo.gClassInfo == null)
+							{
+								modClassInfo.gClassInfo = new modClassInfo.ClassInfo[1];
+							}
+							else
+							{
+								// The array grows by one per line, each time copying the old
+								// entries. Loading n lines makes n arrays.
+								modClassInfo.gClassInfo = (modClassInfo.ClassInfo[])Utils.CopyArray(modClassInfo.gClassInfo, new modClassInfo.ClassInfo[modClassInfo.gClassInfo.Length + 1]);
+							}
+							// A line needs at least three "~" fields. A shorter line throws
+							// IndexOutOfRange, which the catch reports, and the partly loaded
+							// array stays in gClassInfo. A "~" inside a field shifts the later
+							// fields.
+							string[] array = text.Split("~".ToCharArray());
+							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strSectionNumber = array[0];
+							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strClassName = array[1];
+							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strInstructor = array[2];
+						}
+					}
+					streamReader.Close();
+					result = true;
+				}
+			}
+			catch (Exception projectError)
+			{
+				ProjectData.SetProjectError(projectError);
+				Exception ex = projectError;
+				MessageBox.Show("Error Loading\r\n" + ex.Message, "Loading Failed", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+				result = false;
+				ProjectData.ClearProjectError();
+			}
+			return result;
+		}
+		public static bool SaveToFileAssignments(string strFileName)
+		{
+			bool result;
+			try
+			{
+				if (!Directory.Exists("Save Files"))
+				{
+					Directory.CreateDirectory("Save Files");
+				}
+				StreamWriter streamWriter = new StreamWriter("Save Files/" + strFileName);
+				if (modClassInfo.gAssignmentInfo != null)
+				{
+					int first = 0;
+					int num = modClassInfo.gAssignmentInfo.Length - 1;
+					checked
+					{
+						for (int i = first; i <= num; i++)
+						{
+							streamWriter.Write(modClassInfo.gAssignmentInfo[i].strAssignmentTitle);
+							streamWriter.Write("~");
+							streamWriter.Write(modClassInfo.gAssignmentInfo[i].strClass);
+							streamWriter.Write("~");
+							// DateTime.ToString() writes the date and time in the current culture.
+							// ReadFromFileAssignments parses it back with Conversions.ToDate.
+							streamWriter.Write(modClassInfo.gAssignmentInfo[i].datDueDate.ToString());
+							streamWriter.Write("~");
+							streamWriter.Write(modClassInfo.gAssignmentInfo[i].strType);
+							streamWriter.Write("~");
+							streamWriter.Write(modClassInfo.gAssignmentInfo[i].dblPointsPossible);
+							streamWriter.Write("~");
+							streamWriter.Write(modClassInfo.gAssignmentInfo[i].dblPointsRecieved);
+							streamWriter.Write("~");
+							streamWriter.Write(modClassInfo.gAssignmentInfo[i].strStatus);
+							streamWriter.Write("~");
+							streamWriter.Write(modClassInfo.gAssignmentInfo[i].strNotes);
+							streamWriter.WriteLine();
+						}
+					}
+				}
+				streamWriter.Close();
+				result = true;
+			}
+			catch (Exception projectError)
+			{
+				ProjectData.SetProjectError(projectError);
+				Exception ex = projectError;
+				MessageBox.Show("Error Saving\r\n" + ex.Message, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+				result = false;
+				ProjectData.ClearProjectError();
+			}
+			return result;
+		}
+		public static bool ReadFromFileAssignments(string strFileName)
+		{
+			bool result;
+			try
+			{
+				if (!Directory.Exists("Save Files"))
+				{
+					MessageBox.Show("Directory 'Save Files' is not detected. Make sure this folder is located in the same location as Sat.exe", "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+					result = false;
+				}
+				else if (!File.Exists("Save Files/" + strFileName))
+				{
+					MessageBox.Show(strFileName + " was not detected in 'Save Files' folder.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+					result = false;
+				}
+				else
+				{
+					StreamReader streamReader = new StreamReader("Save Files/" + strFileName);
+					modClassInfo.gAssignmentInfo = null;
+					while (!streamReader.EndOfStream)
+					{
+						string text = streamReader.ReadLine();
+						checked
+						{
+							if (modClassInfo.gAssignmentInfo == null)
+							{
+								modClassInfo.gAssignmentInfo = new modClassInfo.AssignmentInfo[1];
+							}
+							else
+							{
+								modClassInfo.gAssignmentInfo = (modClassInfo.AssignmentInfo[])Utils.CopyArray(modClassInfo.gAssignmentInfo, new modClassInfo.AssignmentInfo[modClassInfo.gAssignmentInfo.Length + 1]);
+							}
+							// The field order must match SaveToFileAssignments: title, class,
+							// date, type, possible, received, status, notes. Fewer than eight
+							// fields throws and leaves a partial array.
+							string[] array = text.Split("~".ToCharArray());
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strAssignmentTitle = array[0];
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strClass = array[1];
+							// The date and the numbers are parsed with the current culture, so a
+							// file saved under a different regional format may fail to load.
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].datDueDate = Conversions.ToDate(array[2]);
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strType = array[3];
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].dblPointsPossible = Conversions.ToDouble(array[4]);
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].dblPointsRecieved = Conversions.ToDouble(array[5]);
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strStatus = array[6];
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strNotes = array[7];
+						}
+					}
+					streamReader.Close();
+					result = true;
+				}
+			}
+			catch (Exception projectError)
+			{
+				ProjectData.SetProjectError(projectError);
+				Exception ex = projectError;
+				MessageBox.Show("Error Loading\r\n" + ex.Message, "Loading Failed", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+				result = false;
+				ProjectData.ClearProjectError();
+			}
+			return result;
+		}
+		/// <summary>
+		/// Only direct TextBox children are cleared. Text boxes inside nested containers keep their
+		/// text.
+		/// </summary>
+		public static void clearUserInputTextbox(Panel location)
+		{
+			try
+			{
+				foreach (Control control in location.Controls)
+				{
+					if (control is TextBox)
+					{
+						control.Text = string.Empty;
+					}
+				}
+			}
+			catch (Exception projectError)
+			{
+				ProjectData.SetProjectError(projectError);
+				Exception ex = projectError;
+				MessageBox.Show(ex.Message);
+				ProjectData.ClearProjectError();
+			}
+		}
+		public static void deleteClass(ref string sectionNumber)
+		{
+			try
+			{
+				checked
+				{
+					int num = 0;
+					int first = 0;
+					int num2 = modClassInfo.gClassInfo.Length - 1;
+					for (int i = first; i <= num2; i++)
+					{
+						// If no section number matches, num stays 0 and the first class is shifted
+						// out. If several match, the last one is the one removed.
+						if (Operators.CompareString(sectionNumber, modClassInfo.gClassInfo[i].strSectionNumber, false) == 0)
+						{
+							num = i;
+						}
+					}
+					// Shifting every later element down one overwrites the deleted slot. The
+					// trailing copy is then cut off by the resize below.
+					int next = num + 1;
+					int num3 = modClassInfo.gClassInfo.Length - 1;
+					for (int j = next; j <= num3; j++)
+					{
+						modClassInfo.gClassInfo[j - 1] = modClassInfo.gClassInfo[j];
+					}
+					// Length - 2 + 1 is Length - 1, e.g. 4 classes become 3. With one class left,
+					// the new length is 0, so the array is empty but not null.
+					modClassInfo.gClassInfo = (modClassInfo.ClassInfo[])Utils.CopyArray(modClassInfo.gClassInfo, new modClassInfo.ClassInfo[modClassInfo.gClassInfo.Length - 2 + 1]);
+				}
+			}
+			catch (Exception projectError)
+			{
+				ProjectData.SetProjectError(projectError);
+				Exception ex = projectError;
+				MessageBox.Show(ex.Message);
+				ProjectData.ClearProjectError();
+			}
+		}
+		public static void deleteAssignment(ref string assignment)
+		{
+			try
+			{
+				checked
+				{
+					int num = 0;
+					int first = 0;
+					int num2 = modClassInfo.gAssignmentInfo.Length - 1;
+					for (int i = first; i <= num2; i++)
+					{
+						// An assignment is identified by its displayed text, "(" + short date + ")
+						// " + title. If two records render the same, the last match wins. If none
+						// match, num stays 0 and the first record is removed.
+						if (Operators.CompareString(assignment, "(" + modClassInfo.gAssignmentInfo[i].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[i].strAssignmentTitle, false) == 0)
+						{
+							num = i;
+						}
+					}
+					int next = num + 1;
+					int num3 = modClassInfo.gAssignmentInfo.Length - 1;
+					for (int j = next; j <= num3; j++)
+					{
+						modClassInfo.gAssignmentInfo[j - 1] = modClassInfo.gAssignmentInfo[j];
+					}
+					// Same shrink as deleteClass. Five assignments leave four, and one leaves an
+					// empty array rather than null.
+					modClassInfo.gAssignmentInfo = (modClassInfo.AssignmentInfo[])Utils.CopyArray(modClassInfo.gAssignmentInfo, new modClassInfo.AssignmentInfo[modClassInfo.gAssignmentInfo.Length - 2 + 1]);
+				}
+			}
+			catch (Exception projectError)
+			{
+				ProjectData.SetProjectError(projectError);
+				Exception ex = projectError;
+				MessageBox.Show(ex.Message);
+				ProjectData.ClearProjectError();
+			}
+		}
+		/// <summary>
+		/// Sets intSelectedClass to the index of the selected section, or -1 if nothing, "*" or no
+		/// match is selected.
+		/// </summary>
+		public static void ClassDetails(ref ListBox lstbox)
+		{
+			try
+			{
+				modClassInfo.intSelectedClass = -1;
+				if (lstbox.SelectedItem != null && Operators.CompareString(lstbox.SelectedItem.ToString(), "*", false) != 0)
+				{
+					int first = 0;
+					int num = modClassInfo.gClassInfo.Length - 1;
+					checked
+					{
+						for (int i = first; i <= num; i++)
+						{
+							// This compares string references, not contents, so a section number
+							// read from a file or typed in usually won't match the list item's
+							// text, and intSelectedClass stays -1.
+							if (object.ReferenceEquals(modClassInfo.gClassInfo[i].strSectionNumber, lstbox.SelectedItem.ToString()))
+							{
+								modClassInfo.intSelectedClass = i;
+							}
+						}
+					}
+				}
+			}
+			catch (Exception projectError)
+			{
+				ProjectData.SetProjectError(projectError);
+				Exception ex = projectError;
+				MessageBox.Show(ex.Message);
+				ProjectData.ClearProjectError();
+			}
+		}
+		/// <summary>
+		/// Sets intSelectedAssignment from the "(date) title" text. With duplicates, the last match
+		/// wins, and -1 means none.
+		/// </summary>
+		public static void AssignmentDetails(ref ListBox lstbox)
+		{
+			try
+			{
+				modClassInfo.intSelectedAssignment = -1;
+				if (lstbox.SelectedItem != null)
+				{
+					int first = 0;
+					int num = modClassInfo.gAssignmentInfo.Length - 1;
+					checked
+					{
+						for (int i = first; i <= num; i++)
+						{
+							if (Operators.CompareString(lstbox.SelectedItem.ToString(), "(" + modClassInfo.gAssignmentInfo[i].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[i].strAssignmentTitle, false) == 0)
+							{
+								modClassInfo.intSelectedAssignment = i;
+							}
+						}
+					}
+				}
+			}
+			catch (Exception projectError)
+			{
+				ProjectData.SetProjectError(projectError);
+				Exception ex = projectError;
+				MessageBox.Show(ex.Message);
+				ProjectData.ClearProjectError();
+			}
+		}
+		/// <summary>
+		/// Renames the class reference on every assignment that uses the old section number. It has
+		/// no try, and a null gAssignmentInfo throws to the caller.
+		/// </summary>
+		public static void ClassEditAssignmentInfo(ref string sectionNumber, ref string newnumber)
+		{
+			checked
+			{
+				int first = 0;
+				int num = modClassInfo.gAssignmentInfo.Length - 1;
+				for (int i = first; i <= num; i++)
+				{
+					if (Operators.CompareString(sectionNumber, modClassInfo.gAssignmentInfo[i].strClass, false) == 0)
+					{
+						modClassInfo.gAssignmentInfo[i].strClass = newnumber;
+					}
+				}
+			}
+		}
+	}
+}
