@@ -28,11 +28,7 @@ Public Class frmMain
                 MessageBox.Show("Must have a class selected before attempting to save.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
             Else
-                ' Each name is the class name with the suffix joined directly, with no separator:
-                ' the class "Mis139 Visual Basic I" gives "Mis139 Visual Basic IAssignments" and
-                ' "Mis139 Visual Basic IDue Dates".
-                SaveArray(arrayAssignment, CStr(cboSelectedClass.SelectedItem) & "Assignments")
-                SaveArray(arrayDateDue, CStr(cboSelectedClass.SelectedItem) & "Due Dates")
+                SaveListbox(lstAssignments, cboSelectedClass)
 
             End If
 
@@ -243,6 +239,21 @@ Public Class frmMain
 
 #End Region
 
+#Region "Edit Assignment"
+
+    Private Sub btnEditAssignment_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditAssignment.Click
+        Try
+            editAssignmentAction()
+
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+
+        End Try
+
+    End Sub
+
+#End Region
+
 #Region "Action Subs"
     Private Sub newClassAction()
         Try
@@ -312,6 +323,24 @@ Public Class frmMain
 
             Else
                 DeleteAssignment(Me.lstAssignments)
+
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+
+        End Try
+    End Sub
+
+    Private Sub editAssignmentAction()
+        Try
+            If Me.cboSelectedClass.SelectedItem Is Nothing Then
+                MessageBox.Show("Must have a class selected before attempting to edit an assignment.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+
+            ElseIf Me.lstAssignments.SelectedItem Is Nothing Then
+                MessageBox.Show("Must have an assignment selected before attempting to edit an assignment.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+
+            Else
+                EditAssignment(Me.lstAssignments)
 
             End If
         Catch ex As Exception
