@@ -377,7 +377,7 @@ Public Class AssignmentDB
         cmd.Parameters.AddWithValue("DueDate", assignment.DueDate)
         cmd.Parameters("DueDate").DbType = DbType.Date
 
-        cmd.Parameters.AddWithValue("Type", assignment.GetType.Name)
+        cmd.Parameters.AddWithValue("Type", assignment.Type)
 
         cmd.Parameters.AddWithValue("PointsRecieved", assignment.PointsRecieved)
         cmd.Parameters("PointsRecieved").DbType = DbType.Double
