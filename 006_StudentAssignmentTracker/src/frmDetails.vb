@@ -62,9 +62,10 @@ Public Class frmDetails
             'verify we aren't going to create a class that already exists
             If intSelectedClass <> -1 Then
                 ' AndAlso stops at the first check that fails, so the uniqueness lookup runs only
-                ' once all three fields pass; the save needs every check to return False.
+                ' once all three fields pass; the class's own section number passes it.
                 If ValidateUserInputTextEmpty(txtClassSectionNumber) = False AndAlso ValidateUserInputTextEmpty(txtClassName) = False _
-                    AndAlso ValidateUserInputTextEmpty(txtInstructor) = False AndAlso ValidateUniqueSectionNumber(txtClassSectionNumber.Text) = False Then
+                    AndAlso ValidateUserInputTextEmpty(txtInstructor) = False AndAlso (txtClassSectionNumber.Text = gClassInfo(intSelectedClass).strSectionNumber _
+                    OrElse ValidateUniqueSectionNumber(txtClassSectionNumber.Text) = False) Then
 
                     'Add the class information
                     With gClassInfo(intSelectedClass)
@@ -92,7 +93,8 @@ Public Class frmDetails
                         MessageBox.Show("Must select a class to assign the assignment to before attempting to add.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     ElseIf cboAssignmentType.Text = Nothing Then
                         MessageBox.Show("Must select assignment type before attempting to add.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    ElseIf ValidateUniqueAssignmentTitle(txtAssignmentTitle.Text) = False Then
+                    ElseIf (txtAssignmentTitle.Text = gAssignmentInfo(intSelectedAssignment).strAssignmentTitle AndAlso cboAssignmentClass.Text = gAssignmentInfo(intSelectedAssignment).strClass) _
+                        OrElse ValidateUniqueAssignmentTitle(txtAssignmentTitle.Text, cboAssignmentClass.Text) = False Then
                         ' Fields are written only after the title, class, type and uniqueness
                         ' checks all pass.
                         With gAssignmentInfo(intSelectedAssignment)
