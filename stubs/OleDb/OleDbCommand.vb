@@ -67,7 +67,7 @@ Namespace Global.System.Data.OleDb
         End Property
 
         Public Function AddWithValue(ByVal name As String, ByVal value As Object) As OleDbParameter
-            Dim parameter As New OleDbParameter With {.ParameterName = name, .Value = value, .DbType = DbType.Object}
+            Dim parameter As New OleDbParameter With {.ParameterName = name, .Value = value}
             Add(parameter)
             Return parameter
         End Function
