@@ -44,6 +44,14 @@ Public Class Dialogs
         Next
     End Sub
 
+    ''' <summary>Runs the action and returns the messages it raised.</summary>
+    Public Shared Function Run(ByVal action As Action, ParamArray answers() As String) As List(Of String)
+        Using dialogs As New Dialogs(answers)
+            action()
+            Return dialogs.Messages
+        End Using
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         mTimer.Dispose()
     End Sub

@@ -19,14 +19,6 @@ Public Class MainFormTests
 
     Private Shared ReadOnly Essay As String = #12/18/2026#.ToShortDateString & vbTab & "Essay"
 
-    ''' <summary>Runs the action and returns the messages it raised.</summary>
-    Private Shared Function Run(ByVal action As Action, ParamArray answers() As String) As List(Of String)
-        Using dialogs As New Dialogs(answers)
-            action()
-            Return dialogs.Messages
-        End Using
-    End Function
-
     Private Sub AddClass(ByVal name As String)
         mForm.btnNewClass.PerformClick()
         mForm.txtAddClass.Text = name
@@ -37,7 +29,7 @@ Public Class MainFormTests
         mForm.btnNewAssignment.PerformClick()
         mForm.txtAddAssignmentDueDate.Text = dueDate
         mForm.txtAddAssignmentAssignment.Text = title
-        Return Run(AddressOf mForm.btnAddAssignment.PerformClick)
+        Return Dialogs.Run(AddressOf mForm.btnAddAssignment.PerformClick)
     End Function
 
     <Fact>
@@ -57,7 +49,7 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub AboutShowsTitleAndVersion()
-        Dim messages = Run(AddressOf mForm.mnuAbout.PerformClick)
+        Dim messages = Dialogs.Run(AddressOf mForm.mnuAbout.PerformClick)
         Assert.Equal({"About Student Assignment Tracker Version " & GetType(frmMain).Assembly.GetName.Version.ToString}, messages)
     End Sub
 
@@ -79,7 +71,7 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub DeleteClassRemovesTheSelectedClassOrAsksForOne()
-        Assert.Equal({"Must have a class selected before attempting to delete a class."}, Run(AddressOf mForm.btnDeleteClass.PerformClick))
+        Assert.Equal({"Must have a class selected before attempting to delete a class."}, Dialogs.Run(AddressOf mForm.btnDeleteClass.PerformClick))
 
         AddClass("CIS 101")
         mForm.mnuDeleteClass.PerformClick()
@@ -88,7 +80,7 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub NewAssignmentNeedsAClass()
-        Assert.Equal({"Must have a class selected before attempting to enter a new assignment."}, Run(AddressOf mForm.mnuNewAssignment.PerformClick))
+        Assert.Equal({"Must have a class selected before attempting to enter a new assignment."}, Dialogs.Run(AddressOf mForm.mnuNewAssignment.PerformClick))
         Assert.False(mForm.pnlAddAssignment.Visible)
     End Sub
 
@@ -113,12 +105,12 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub DeleteAssignmentRemovesEverySelectedEntry()
-        Assert.Equal({"Must have a class selected before attempting to delete assignments."}, Run(AddressOf mForm.mnuDeleteAssignment.PerformClick))
+        Assert.Equal({"Must have a class selected before attempting to delete assignments."}, Dialogs.Run(AddressOf mForm.mnuDeleteAssignment.PerformClick))
         AddClass("CIS 101")
         AddAssignment("12/18/2026", "Essay")
         AddAssignment("12/19/2026", "Quiz")
         AddAssignment("12/20/2026", "Exam")
-        Assert.Equal({"Must have assignments selected before attempting to delete assignments."}, Run(AddressOf mForm.btnDeleteAssignment.PerformClick))
+        Assert.Equal({"Must have assignments selected before attempting to delete assignments."}, Dialogs.Run(AddressOf mForm.btnDeleteAssignment.PerformClick))
 
         mForm.lstAssignments.SetSelected(1, True)
         mForm.lstAssignments.SetSelected(2, True)
@@ -128,13 +120,13 @@ Public Class MainFormTests
 
     <Fact>
     Public Sub EditAssignmentChangesTitleAndDueDate()
-        Assert.Equal({"Must have a class selected before attempting to edit an assignment."}, Run(AddressOf mForm.btnEditAssignment.PerformClick))
+        Assert.Equal({"Must have a class selected before attempting to edit an assignment."}, Dialogs.Run(AddressOf mForm.btnEditAssignment.PerformClick))
         AddClass("CIS 101")
         AddAssignment("12/18/2026", "Essay")
-        Assert.Equal({"Must have an assignment selected before attempting to edit an assignment."}, Run(AddressOf mForm.btnEditAssignment.PerformClick))
+        Assert.Equal({"Must have an assignment selected before attempting to edit an assignment."}, Dialogs.Run(AddressOf mForm.btnEditAssignment.PerformClick))
 
         mForm.lstAssignments.SetSelected(0, True)
-        Dim messages = Run(AddressOf mForm.btnEditAssignment.PerformClick, "Final essay", "12/21/2026")
+        Dim messages = Dialogs.Run(AddressOf mForm.btnEditAssignment.PerformClick, "Final essay", "12/21/2026")
         Assert.Equal({"Assignment: Essay", "Due Date: " & #12/18/2026#.ToShortDateString}, messages)
         Assert.Equal({#12/21/2026#.ToShortDateString & vbTab & "Final essay"}, mForm.lstAssignments.Items.Cast(Of String))
     End Sub
@@ -145,9 +137,9 @@ Public Class MainFormTests
         AddAssignment("12/18/2026", "Essay")
         mForm.lstAssignments.SetSelected(0, True)
 
-        Run(AddressOf mForm.btnEditAssignment.PerformClick, New String() {Nothing})
-        Run(AddressOf mForm.btnEditAssignment.PerformClick, "Final essay", Nothing)
-        Dim messages = Run(AddressOf mForm.btnEditAssignment.PerformClick, "Final essay", "someday")
+        Dialogs.Run(AddressOf mForm.btnEditAssignment.PerformClick, New String() {Nothing})
+        Dialogs.Run(AddressOf mForm.btnEditAssignment.PerformClick, "Final essay", Nothing)
+        Dim messages = Dialogs.Run(AddressOf mForm.btnEditAssignment.PerformClick, "Final essay", "someday")
         Assert.Equal("Conversion from string ""someday"" to type 'Date' is not valid.", messages.Last)
         Assert.Equal({Essay}, mForm.lstAssignments.Items.Cast(Of String))
     End Sub
@@ -157,24 +149,24 @@ Public Class MainFormTests
         AddClass("CIS 101")
         AddAssignment("12/18/2026", "Essay")
         AddAssignment("12/20/2026", "Quiz")
-        Assert.Equal({"Save Successful"}, Run(AddressOf mForm.mnuSave.PerformClick))
+        Assert.Equal({"Save Successful"}, Dialogs.Run(AddressOf mForm.mnuSave.PerformClick))
         Dim saved = mForm.lstAssignments.Items.Cast(Of String).ToList()
 
         Using fresh As New frmMain
             fresh.Show()
             fresh.cboSelectedClass.Items.Add("CIS 101")
             fresh.cboSelectedClass.SelectedItem = "CIS 101"
-            Assert.Equal({"Load Successful"}, Run(AddressOf fresh.mnuLoad.PerformClick))
+            Assert.Equal({"Load Successful"}, Dialogs.Run(AddressOf fresh.mnuLoad.PerformClick))
             Assert.Equal(saved, fresh.lstAssignments.Items.Cast(Of String))
         End Using
     End Sub
 
     <Fact>
     Public Sub SaveAndLoadNeedAClassAndLoadReportsAMissingFile()
-        Assert.Equal({"Must have a class selected before attempting to save."}, Run(AddressOf mForm.mnuSave.PerformClick))
-        Assert.Equal({"Must have a class selected before attempting to load."}, Run(AddressOf mForm.mnuLoad.PerformClick))
+        Assert.Equal({"Must have a class selected before attempting to save."}, Dialogs.Run(AddressOf mForm.mnuSave.PerformClick))
+        Assert.Equal({"Must have a class selected before attempting to load."}, Dialogs.Run(AddressOf mForm.mnuLoad.PerformClick))
         AddClass("CIS 101")
-        Assert.StartsWith("Load failed:", Run(AddressOf mForm.mnuLoad.PerformClick).Single)
+        Assert.StartsWith("Load failed:", Dialogs.Run(AddressOf mForm.mnuLoad.PerformClick).Single)
     End Sub
 
 End Class

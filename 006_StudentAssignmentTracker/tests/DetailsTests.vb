@@ -24,40 +24,40 @@ Public Class DetailsTests
     <Fact>
     Public Sub SaveClassChecksItsFieldsAndKeepsItsOwnSectionNumber()
         mForm.txtClassName.Text = ""
-        Assert.Equal({"All text boxes with a * are required entries and cannot be empty."}, Run(AddressOf mForm.btnSaveClass.PerformClick))
+        Assert.Equal({"All text boxes with a * are required entries and cannot be empty."}, Dialogs.Run(AddressOf mForm.btnSaveClass.PerformClick))
         mForm.txtClassName.Text = "Visual Basic II"
         mForm.txtClassSectionNumber.Text = "CIS101"
-        Assert.Equal({"A Class with the section number CIS101 already exist, please input another section number."}, Run(AddressOf mForm.btnSaveClass.PerformClick))
+        Assert.Equal({"A Class with the section number CIS101 already exist, please input another section number."}, Dialogs.Run(AddressOf mForm.btnSaveClass.PerformClick))
         Assert.Equal("Visual Basic I", gClassInfo(1).strClassName)
 
         mForm.txtClassSectionNumber.Text = "MIS139"
         mForm.txtInstructor.Text = "Brown"
-        Assert.Equal({"Your class has been updated with your changes."}, Run(AddressOf mForm.btnSaveClass.PerformClick))
+        Assert.Equal({"Your class has been updated with your changes."}, Dialogs.Run(AddressOf mForm.btnSaveClass.PerformClick))
         Assert.Equal({"MIS139", "Visual Basic II", "Brown"}, {gClassInfo(1).strSectionNumber, gClassInfo(1).strClassName, gClassInfo(1).strInstructor})
     End Sub
 
     <Fact>
     Public Sub SaveAssignmentChecksItsFields()
         mForm.txtAssignmentTitle.Text = ""
-        Assert.Equal({"All text boxes with a * are required entries and cannot be empty.", "Must fill in all fields with a '*' before attempting to add assignment"}, Run(AddressOf mForm.btnSaveAssignment.PerformClick))
+        Assert.Equal({"All text boxes with a * are required entries and cannot be empty.", "Must fill in all fields with a '*' before attempting to add assignment"}, Dialogs.Run(AddressOf mForm.btnSaveAssignment.PerformClick))
         mForm.txtAssignmentTitle.Text = "Final Exam"
-        Assert.Equal({"An assignment with the title Final Exam already exist for the class MIS139, please input another name."}, Run(AddressOf mForm.btnSaveAssignment.PerformClick))
+        Assert.Equal({"An assignment with the title Final Exam already exist for the class MIS139, please input another name."}, Dialogs.Run(AddressOf mForm.btnSaveAssignment.PerformClick))
         mForm.cboAssignmentType.SelectedIndex = -1
-        Assert.Equal({"Must select assignment type before attempting to add."}, Run(AddressOf mForm.btnSaveAssignment.PerformClick))
+        Assert.Equal({"Must select assignment type before attempting to add."}, Dialogs.Run(AddressOf mForm.btnSaveAssignment.PerformClick))
         mForm.cboAssignmentClass.SelectedIndex = -1
-        Assert.Equal({"Must select a class to assign the assignment to before attempting to add."}, Run(AddressOf mForm.btnSaveAssignment.PerformClick))
+        Assert.Equal({"Must select a class to assign the assignment to before attempting to add."}, Dialogs.Run(AddressOf mForm.btnSaveAssignment.PerformClick))
         Assert.Equal("Quiz 1", gAssignmentInfo(1).strAssignmentTitle)
     End Sub
 
     <Fact>
     Public Sub SaveAssignmentKeepsItsOwnTitleAndTakesATitleOfAnotherClass()
         mForm.txtAssignmentNotes.Text = "Chapters 1 and 2"
-        Assert.Equal({"Your assignment has been updated with your changes."}, Run(AddressOf mForm.btnSaveAssignment.PerformClick))
+        Assert.Equal({"Your assignment has been updated with your changes."}, Dialogs.Run(AddressOf mForm.btnSaveAssignment.PerformClick))
         Assert.Equal("Chapters 1 and 2", gAssignmentInfo(1).strNotes)
 
         mForm.txtAssignmentTitle.Text = "Essay 1"
         mForm.datAssignmentDueDate.Value = #12/21/2026#
-        Assert.Equal({"Your assignment has been updated with your changes."}, Run(AddressOf mForm.btnSaveAssignment.PerformClick))
+        Assert.Equal({"Your assignment has been updated with your changes."}, Dialogs.Run(AddressOf mForm.btnSaveAssignment.PerformClick))
         Assert.Equal({"Essay 1", "MIS139"}, {gAssignmentInfo(1).strAssignmentTitle, gAssignmentInfo(1).strClass})
         Assert.Equal(#12/21/2026#, gAssignmentInfo(1).datDueDate)
     End Sub

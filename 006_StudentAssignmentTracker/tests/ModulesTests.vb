@@ -87,10 +87,10 @@ Public Class ModulesTests
     Public Sub ReadingReportsAMissingFolderOrFile()
         Dim result As Boolean = True
         Assert.Equal({"Directory 'Save Files' is not detected. Make sure this folder is located in the same location as Sat.exe"},
-                     Run(Sub() result = ReadFromFileClass("classes.txt")))
+                     Dialogs.Run(Sub() result = ReadFromFileClass("classes.txt")))
         Assert.False(result)
         IO.Directory.CreateDirectory("Save Files")
-        Assert.Equal({"assignments.txt was not detected in 'Save Files' folder."}, Run(Sub() result = ReadFromFileAssignments("assignments.txt")))
+        Assert.Equal({"assignments.txt was not detected in 'Save Files' folder."}, Dialogs.Run(Sub() result = ReadFromFileAssignments("assignments.txt")))
         Assert.False(result)
         Assert.Equal(3, gAssignmentInfo.Length)
     End Sub
@@ -139,19 +139,19 @@ Public Class ModulesTests
     <Fact>
     Public Sub ValidationRefusesEmptyTakenAndNegativeInput()
         Dim box As New TextBox
-        Assert.Equal({"All text boxes with a * are required entries and cannot be empty."}, Run(Sub() Assert.True(ValidateUserInputTextEmpty(box))))
+        Assert.Equal({"All text boxes with a * are required entries and cannot be empty."}, Dialogs.Run(Sub() Assert.True(ValidateUserInputTextEmpty(box))))
         box.Text = "MIS139"
         Assert.False(ValidateUserInputTextEmpty(box))
 
-        Assert.Equal({"A Class with the section number MIS139 already exist, please input another section number."}, Run(Sub() Assert.True(ValidateUniqueSectionNumber("MIS139"))))
+        Assert.Equal({"A Class with the section number MIS139 already exist, please input another section number."}, Dialogs.Run(Sub() Assert.True(ValidateUniqueSectionNumber("MIS139"))))
         Assert.False(ValidateUniqueSectionNumber("MIS140"))
-        Assert.Equal({"An assignment with the title Quiz 1 already exist for the class MIS139, please input another name."}, Run(Sub() Assert.True(ValidateUniqueAssignmentTitle("Quiz 1", "MIS139"))))
+        Assert.Equal({"An assignment with the title Quiz 1 already exist for the class MIS139, please input another name."}, Dialogs.Run(Sub() Assert.True(ValidateUniqueAssignmentTitle("Quiz 1", "MIS139"))))
         Assert.False(ValidateUniqueAssignmentTitle("Quiz 1", "CIS101"))
 
         box.Text = "-1"
-        Assert.Equal({"Numbers entered cannot be less than 0."}, Run(Sub() Assert.True(ValidateNumber(box))))
+        Assert.Equal({"Numbers entered cannot be less than 0."}, Dialogs.Run(Sub() Assert.True(ValidateNumber(box))))
         box.Text = "ten"
-        Assert.Empty(Run(Sub() Assert.True(ValidateNumber(box))))
+        Assert.Empty(Dialogs.Run(Sub() Assert.True(ValidateNumber(box))))
         box.Text = "0"
         Assert.False(ValidateNumber(box))
     End Sub

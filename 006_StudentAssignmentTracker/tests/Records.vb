@@ -17,14 +17,6 @@ Module Records
         intSelectedAssignment = 1
     End Sub
 
-    ''' <summary>Runs the action and returns the messages it raised.</summary>
-    Public Function Run(ByVal action As Action) As List(Of String)
-        Using dialogs As New Dialogs()
-            action()
-            Return dialogs.Messages
-        End Using
-    End Function
-
     Public Function Listed(ByVal list As ListBox) As String()
         Return list.Items.Cast(Of Object).Select(Function(item) item.ToString).ToArray()
     End Function
