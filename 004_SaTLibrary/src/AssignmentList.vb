@@ -35,6 +35,16 @@ Public Class AssignmentList
     ' Saves the objects to the database
     Public Sub Save()
 
+        ' Add each assignment the database lacks (giving it its ID) and write the others over their stored rows
+        For Each assignment As Assignment In Me
+            Dim stored As Assignment = AssignmentDB.GetAssignment(assignment.ID)
+            If stored Is Nothing Then
+                AssignmentDB.AddAssignment(assignment)
+            Else
+                AssignmentDB.EditAssignment(stored, assignment)
+            End If
+        Next
+
     End Sub
 
     ''' <summary>

@@ -20,6 +20,16 @@ Public Class CourseList
 
     Public Sub Save()
 
+        ' Add each course the database lacks and write the others over their stored rows
+        For Each course As Course In Me
+            Dim stored As Course = CourseDB.GetCourse(course.SectionNumber)
+            If stored Is Nothing Then
+                CourseDB.AddCourse(course)
+            Else
+                CourseDB.EditCourse(stored, course)
+            End If
+        Next
+
     End Sub
 
     Public Overloads Sub Add(ByVal course As Course)

@@ -64,6 +64,38 @@ Public Class LibraryTests
     End Sub
 
     <Fact>
+    Public Sub CourseListSaveWritesChangesAndInsertedCoursesOnce()
+        CourseDB.AddCourse(mCourse)
+        Dim courses As New CourseList
+        courses.Fill()
+        courses(0).Instructor = "Jones"
+        courses.Insert(0, New Course With {.SectionNumber = "ACC101", .Name = "Accounting", .Instructor = "Lee"})
+        courses.Save()
+
+        Dim saved As New CourseList
+        saved.Fill()
+        Assert.Equal({"ACC101 Lee", "MIS139 Jones"}, saved.Select(Function(c) c.SectionNumber & " " & c.Instructor))
+    End Sub
+
+    <Fact>
+    Public Sub AssignmentListSaveWritesChangesAndInsertedAssignmentsOnce()
+        CourseDB.AddCourse(mCourse)
+        Dim stored As New AssignmentList
+        stored.Add(NewAssignment("Final", #12/22/2026#))
+        Dim assignments As New AssignmentList
+        assignments.Fill(mCourse)
+        assignments(0).Status = "Graded"
+        Dim essay As Assignment = NewAssignment("Essay", #12/18/2026#)
+        assignments.Insert(0, essay)
+        assignments.Save()
+        Assert.True(essay.ID > 0)
+
+        Dim saved As New AssignmentList
+        saved.Fill(mCourse)
+        Assert.Equal({"Essay Open", "Final Graded"}, saved.Select(Function(a) a.Title & " " & a.Status))
+    End Sub
+
+    <Fact>
     Public Sub CourseDBCalls()
         Assert.Equal("MIS139", CourseDB.AddCourse(mCourse))
         CourseDB.AddCourse(New Course With {.SectionNumber = "ACC101", .Name = "Accounting", .Instructor = "Lee"})
