@@ -67,12 +67,23 @@ Public Class frmDetails
                     AndAlso ValidateUserInputTextEmpty(txtInstructor) = False AndAlso (txtClassSectionNumber.Text = gClassInfo(intSelectedClass).strSectionNumber _
                     OrElse ValidateUniqueSectionNumber(txtClassSectionNumber.Text) = False) Then
 
+                    'Move the class's assignments to the new section number
+                    If gAssignmentInfo IsNot Nothing Then
+                        ClassEditAssignmentInfo(gClassInfo(intSelectedClass).strSectionNumber, txtClassSectionNumber.Text)
+                    End If
+
                     'Add the class information
                     With gClassInfo(intSelectedClass)
                         .strSectionNumber = txtClassSectionNumber.Text
                         .strClassName = txtClassName.Text
                         .strInstructor = txtInstructor.Text
                     End With
+
+                    'List the new section number in the assignment's class box
+                    If intSelectedAssignment <> -1 Then
+                        reloadCBO(cboAssignmentClass)
+                        cboAssignmentClass.Text = gAssignmentInfo(intSelectedAssignment).strClass
+                    End If
                     MessageBox.Show("Your class has been updated with your changes.", "Success", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
             End If

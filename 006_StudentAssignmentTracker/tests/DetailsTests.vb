@@ -37,6 +37,22 @@ Public Class DetailsTests
     End Sub
 
     <Fact>
+    Public Sub SaveClassMovesItsAssignmentsToANewSectionNumber()
+        mForm.txtClassSectionNumber.Text = "MIS140"
+        Assert.Equal({"Your class has been updated with your changes."}, Dialogs.Run(AddressOf mForm.btnSaveClass.PerformClick))
+        Assert.Equal({"CIS101", "MIS140", "MIS140"}, gAssignmentInfo.Select(Function(a) a.strClass))
+        Assert.Equal({"CIS101", "MIS140"}, mForm.cboAssignmentClass.Items.Cast(Of String))
+        Assert.Equal("MIS140", mForm.cboAssignmentClass.Text)
+
+        ' With no assignments at all the class is still saved.
+        gAssignmentInfo = Nothing
+        intSelectedAssignment = -1
+        mForm.txtClassSectionNumber.Text = "MIS141"
+        Assert.Equal({"Your class has been updated with your changes."}, Dialogs.Run(AddressOf mForm.btnSaveClass.PerformClick))
+        Assert.Equal("MIS141", gClassInfo(1).strSectionNumber)
+    End Sub
+
+    <Fact>
     Public Sub SaveAssignmentChecksItsFields()
         mForm.txtAssignmentTitle.Text = ""
         Assert.Equal({"All text boxes with a * are required entries and cannot be empty.", "Must fill in all fields with a '*' before attempting to add assignment"}, Dialogs.Run(AddressOf mForm.btnSaveAssignment.PerformClick))
