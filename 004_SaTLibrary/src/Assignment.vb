@@ -175,9 +175,8 @@ Public Class Assignment
     ''' ToString Method for the Assignment
     ''' </summary>
     Public Overrides Function ToString() As String
-        ' This throws when Title is Nothing, which is the case after the parameterless constructor
-        ' until Title is set.
-        Return Title.ToString()
+        ' Title is Nothing after the parameterless constructor until it is set; that shows as empty.
+        Return If(Title, String.Empty)
     End Function
 
     ''' <summary>
@@ -241,7 +240,7 @@ Public Class Assignment
                 Dim retVal As Integer = Me.GetType().Name.CompareTo(asign.GetType.Name)
                 Return retVal
             End If
-            Return Me.Title.CompareTo(asign.Title)
+            Return String.Compare(Me.Title, asign.Title)
         Else
             ' Sorting a list that mixes Assignments with other types fails here.
             Throw New ArgumentException("Object is not an Assignment")

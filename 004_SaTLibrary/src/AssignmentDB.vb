@@ -139,8 +139,8 @@ Public Class AssignmentDB
                     .Description = dr("Description")
                     .DueDate = CDate(dr("DueDate"))
                     .Type = dr("Type")
-                    .PointsPossible = CDbl(dr("PointsPossible"))
-                    .PointsRecieved = CDbl(dr("PointsRecieved"))
+                    If IsDBNull(dr("PointsPossible")) Then .PointsPossible = 0 Else .PointsPossible = CDbl(dr("PointsPossible"))
+                    If IsDBNull(dr("PointsRecieved")) Then .PointsRecieved = 0 Else .PointsRecieved = CDbl(dr("PointsRecieved"))
                     .Status = dr("Status")
                 End With
 

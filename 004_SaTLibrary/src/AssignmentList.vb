@@ -53,20 +53,20 @@ Public Class AssignmentList
     ''' </summary>
     Public Overloads Sub Add(ByVal assignment As Assignment)
 
-        ' add new assignment to list 
-        MyBase.Add(assignment)
-
         ' add new assignment to db 
         AssignmentDB.AddAssignment(assignment)
+
+        ' add new assignment to list 
+        MyBase.Add(assignment)
 
     End Sub
 
     Public Overloads Sub Remove(ByVal assignment As Assignment)
 
-        ' remove assignment from list
-        MyBase.Remove(assignment)
-        ' remove assignment from db
-        AssignmentDB.DeleteAssignment(assignment)
+        ' remove assignment from db, and from the list once the row is gone
+        If (AssignmentDB.DeleteAssignment(assignment)) Then
+            MyBase.Remove(assignment)
+        End If
 
     End Sub
 

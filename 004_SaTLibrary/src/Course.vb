@@ -10,7 +10,7 @@ Public Class Course
     Private mSectionNumber As String
     Private mName As String
     Private mInstructor As String
-    Private mAssignments As AssignmentList
+    Private mAssignments As New AssignmentList
 
 #End Region
 
@@ -99,7 +99,7 @@ Public Class Course
     End Function
 
     ''' <summary>
-    ''' Orders by SectionNumber using String.CompareTo, which is culture-sensitive. Equal section
+    ''' Orders by SectionNumber using String.Compare, which is culture-sensitive. Equal section
     ''' numbers fall back to the runtime type name, so two plain Course objects with the same number
     ''' compare as 0. Any course sorts after Nothing, and a non-Course argument throws
     ''' ArgumentException.
@@ -124,7 +124,7 @@ Public Class Course
                 Return (Me.GetType().Name.CompareTo(course.GetType.Name))
             Else
                 ' Otherwise return the course section number based on a string comparison
-                Return (Me.SectionNumber.CompareTo(course.SectionNumber))
+                Return (String.Compare(Me.SectionNumber, course.SectionNumber))
             End If
 
         Else

@@ -34,19 +34,18 @@ Public Class CourseList
 
     Public Overloads Sub Add(ByVal course As Course)
 
-        MyBase.Add(course)
-
         CourseDB.AddCourse(course)
+
+        MyBase.Add(course)
 
     End Sub
 
     Public Overloads Sub Remove(ByVal course As Course)
 
-        ' remove course from coursess
-        MyBase.Remove(course)
-
-        ' delete course from the db
-        CourseDB.DeleteCourse(course)
+        ' delete course from the db, and from coursess once the row is gone
+        If (CourseDB.DeleteCourse(course)) Then
+            MyBase.Remove(course)
+        End If
 
     End Sub
 

@@ -101,6 +101,7 @@ Public Class LibraryTests
         CourseDB.AddCourse(New Course With {.SectionNumber = "ACC101", .Name = "Accounting", .Instructor = "Lee"})
         Assert.Equal({"ACC101", "MIS139"}, CourseDB.GetCourses().Select(Function(c) c.SectionNumber))
         Assert.Null(CourseDB.GetCourse("XYZ999"))
+        Assert.Empty(CourseDB.GetCourse("MIS139").Assignments)
 
         Dim renamed As Course = CType(mCourse.Clone(), Course)
         renamed.Name = "VB"
@@ -128,6 +129,14 @@ Public Class LibraryTests
         Assert.Equal(#12/21/2026#, AssignmentDB.GetAssignmentListForSectionNumber(mCourse).Single.DueDate)
         Assert.True(AssignmentDB.DeleteAssignment(moved))
         Assert.Empty(AssignmentDB.GetAssignmentListForSectionNumber(mCourse))
+
+        ' A row without points reads as 0 points, one at a time as in the course's list
+        AssignmentDB.AddAssignment(quiz)
+        Dim cn As OleDbConnection = SaTDB.GetConnection()
+        cn.Open()
+        Call New OleDbCommand("UPDATE Assignments SET PointsRecieved = NULL, PointsPossible = NULL", cn).ExecuteNonQuery()
+        cn.Close()
+        Assert.Equal({0.0, 0.0}, {AssignmentDB.GetAssignment(quiz.ID).PointsRecieved, AssignmentDB.GetAssignment(quiz.ID).PointsPossible})
     End Sub
 
     <Fact>
