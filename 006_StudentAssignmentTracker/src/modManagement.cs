@@ -71,6 +71,7 @@ namespace Student_Assignment_Tracker
 			{
 				checked
 				{
+					lstbox.Items.Clear();
 					if (modClassInfo.gAssignmentInfo != null)
 					{
 						bool flag;
@@ -94,9 +95,6 @@ namespace Student_Assignment_Tracker
 						{
 							flag2 = true;
 						}
-						// Clearing happens only when gAssignmentInfo is non-null, so with no
-						// assignments the list keeps its old items.
-						lstbox.Items.Clear();
 						if (flag && flag2)
 						{
 							int first = 0;
@@ -155,6 +153,18 @@ namespace Student_Assignment_Tracker
 				ProjectData.ClearProjectError();
 			}
 		}
+		/// <summary>
+		/// A "%", "~" or line break in a field is written as %25, %7E, %0D or %0A, so the field
+		/// neither splits its line nor shifts the fields after it; UnescapeField reads it back.
+		/// </summary>
+		private static string EscapeField(string field)
+		{
+			return (field ?? "").Replace("%", "%25").Replace("~", "%7E").Replace("\r", "%0D").Replace("\n", "%0A");
+		}
+		private static string UnescapeField(string field)
+		{
+			return field.Replace("%0A", "\n").Replace("%0D", "\r").Replace("%7E", "~").Replace("%25", "%");
+		}
 		public static bool SaveToFileClass(string strFileName)
 		{
 			bool result;
@@ -177,11 +187,11 @@ namespace Student_Assignment_Tracker
 						{
 							// One class per line as section~name~instructor, the order
 							// ReadFromFileClass expects.
-							streamWriter.Write(modClassInfo.gClassInfo[i].strSectionNumber);
+							streamWriter.Write(EscapeField(modClassInfo.gClassInfo[i].strSectionNumber));
 							streamWriter.Write("~");
-							streamWriter.Write(modClassInfo.gClassInfo[i].strClassName);
+							streamWriter.Write(EscapeField(modClassInfo.gClassInfo[i].strClassName));
 							streamWriter.Write("~");
-							streamWriter.Write(modClassInfo.gClassInfo[i].strInstructor);
+							streamWriter.Write(EscapeField(modClassInfo.gClassInfo[i].strInstructor));
 							streamWriter.WriteLine();
 						}
 					}
@@ -204,6 +214,7 @@ namespace Student_Assignment_Tracker
 		public static bool ReadFromFileClass(string strFileName)
 		{
 			bool result;
+			StreamReader streamReader = null;
 			try
 			{
 				if (!Directory.Exists("Save Files"))
@@ -218,7 +229,7 @@ namespace Student_Assignment_Tracker
 				}
 				else
 				{
-					StreamReader streamReader = new StreamReader("Save Files/" + strFileName);
+					streamReader = new StreamReader("Save Files/" + strFileName);
 					// Clearing first means each loaded line rebuilds the array from scratch, and a
 					// file with no lines leaves gClassInfo null.
 					modClassInfo.gClassInfo = null;
@@ -239,12 +250,11 @@ namespace Student_Assignment_Tracker
 							}
 							// A line needs at least three "~" fields. A shorter line throws
 							// IndexOutOfRange, which the catch reports, and the partly loaded
-							// array stays in gClassInfo. A "~" inside a field shifts the later
-							// fields.
+							// array stays in gClassInfo.
 							string[] array = text.Split("~".ToCharArray());
-							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strSectionNumber = array[0];
-							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strClassName = array[1];
-							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strInstructor = array[2];
+							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strSectionNumber = UnescapeField(array[0]);
+							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strClassName = UnescapeField(array[1]);
+							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strInstructor = UnescapeField(array[2]);
 						}
 					}
 					streamReader.Close();
@@ -258,6 +268,13 @@ namespace Student_Assignment_Tracker
 				MessageBox.Show("Error Loading\r\n" + ex.Message, "Loading Failed", MessageBoxButtons.OK, MessageBoxIcon.Hand);
 				result = false;
 				ProjectData.ClearProjectError();
+			}
+			finally
+			{
+				if (streamReader != null)
+				{
+					streamReader.Close();
+				}
 			}
 			return result;
 		}
@@ -279,23 +296,23 @@ namespace Student_Assignment_Tracker
 					{
 						for (int i = first; i <= num; i++)
 						{
-							streamWriter.Write(modClassInfo.gAssignmentInfo[i].strAssignmentTitle);
+							streamWriter.Write(EscapeField(modClassInfo.gAssignmentInfo[i].strAssignmentTitle));
 							streamWriter.Write("~");
-							streamWriter.Write(modClassInfo.gAssignmentInfo[i].strClass);
+							streamWriter.Write(EscapeField(modClassInfo.gAssignmentInfo[i].strClass));
 							streamWriter.Write("~");
 							// DateTime.ToString() writes the date and time in the current culture.
 							// ReadFromFileAssignments parses it back with Conversions.ToDate.
 							streamWriter.Write(modClassInfo.gAssignmentInfo[i].datDueDate.ToString());
 							streamWriter.Write("~");
-							streamWriter.Write(modClassInfo.gAssignmentInfo[i].strType);
+							streamWriter.Write(EscapeField(modClassInfo.gAssignmentInfo[i].strType));
 							streamWriter.Write("~");
 							streamWriter.Write(modClassInfo.gAssignmentInfo[i].dblPointsPossible);
 							streamWriter.Write("~");
 							streamWriter.Write(modClassInfo.gAssignmentInfo[i].dblPointsRecieved);
 							streamWriter.Write("~");
-							streamWriter.Write(modClassInfo.gAssignmentInfo[i].strStatus);
+							streamWriter.Write(EscapeField(modClassInfo.gAssignmentInfo[i].strStatus));
 							streamWriter.Write("~");
-							streamWriter.Write(modClassInfo.gAssignmentInfo[i].strNotes);
+							streamWriter.Write(EscapeField(modClassInfo.gAssignmentInfo[i].strNotes));
 							streamWriter.WriteLine();
 						}
 					}
@@ -316,6 +333,7 @@ namespace Student_Assignment_Tracker
 		public static bool ReadFromFileAssignments(string strFileName)
 		{
 			bool result;
+			StreamReader streamReader = null;
 			try
 			{
 				if (!Directory.Exists("Save Files"))
@@ -330,7 +348,7 @@ namespace Student_Assignment_Tracker
 				}
 				else
 				{
-					StreamReader streamReader = new StreamReader("Save Files/" + strFileName);
+					streamReader = new StreamReader("Save Files/" + strFileName);
 					modClassInfo.gAssignmentInfo = null;
 					while (!streamReader.EndOfStream)
 					{
@@ -349,16 +367,16 @@ namespace Student_Assignment_Tracker
 							// date, type, possible, received, status, notes. Fewer than eight
 							// fields throws and leaves a partial array.
 							string[] array = text.Split("~".ToCharArray());
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strAssignmentTitle = array[0];
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strClass = array[1];
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strAssignmentTitle = UnescapeField(array[0]);
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strClass = UnescapeField(array[1]);
 							// The date and the numbers are parsed with the current culture, so a
 							// file saved under a different regional format may fail to load.
 							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].datDueDate = Conversions.ToDate(array[2]);
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strType = array[3];
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strType = UnescapeField(array[3]);
 							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].dblPointsPossible = Conversions.ToDouble(array[4]);
 							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].dblPointsRecieved = Conversions.ToDouble(array[5]);
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strStatus = array[6];
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strNotes = array[7];
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strStatus = UnescapeField(array[6]);
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strNotes = UnescapeField(array[7]);
 						}
 					}
 					streamReader.Close();
@@ -372,6 +390,13 @@ namespace Student_Assignment_Tracker
 				MessageBox.Show("Error Loading\r\n" + ex.Message, "Loading Failed", MessageBoxButtons.OK, MessageBoxIcon.Hand);
 				result = false;
 				ProjectData.ClearProjectError();
+			}
+			finally
+			{
+				if (streamReader != null)
+				{
+					streamReader.Close();
+				}
 			}
 			return result;
 		}

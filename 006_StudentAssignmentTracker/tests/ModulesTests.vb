@@ -70,6 +70,9 @@ Public Class ModulesTests
 
     <Fact>
     Public Sub FilesRoundTripClassesAndAssignments()
+        gClassInfo(1).strClassName = "Visual Basic I ~ Forms"
+        gAssignmentInfo(1).strAssignmentTitle = "Quiz~1"
+        gAssignmentInfo(1).strNotes = "Chapter 1" & vbCrLf & "Worth 5%, bring pen ~ paper"
         Dim classes = gClassInfo
         Dim assignments = gAssignmentInfo
         Assert.True(SaveToFileClass("classes.txt"))
@@ -77,8 +80,9 @@ Public Class ModulesTests
         gClassInfo = Nothing
         gAssignmentInfo = Nothing
 
-        Assert.True(ReadFromFileClass("classes.txt"))
-        Assert.True(ReadFromFileAssignments("assignments.txt"))
+        Dim read As Boolean
+        Assert.Empty(Dialogs.Run(Sub() read = ReadFromFileClass("classes.txt") And ReadFromFileAssignments("assignments.txt")))
+        Assert.True(read)
         Assert.Equal(classes, gClassInfo)
         Assert.Equal(assignments, gAssignmentInfo)
     End Sub
