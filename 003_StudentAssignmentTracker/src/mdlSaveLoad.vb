@@ -7,9 +7,8 @@ Module mdlSaveLoad
         Try
 
 
-            ' A leading backslash roots this path at the current drive, not at a fixed drive
-            ' letter.
-            My.Computer.FileSystem.CreateDirectory("\SaT Save Files")
+            ' The same folder that loadArray and SaveArray look for.
+            My.Computer.FileSystem.CreateDirectory("C:\SaT Save Files")
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
