@@ -1,4 +1,3 @@
-using Microsoft.VisualBasic;
 using System;
 
 namespace Student_Assignment_Tracker
@@ -9,8 +8,8 @@ namespace Student_Assignment_Tracker
 		/// Null until the first class is added or loaded. Deletions can leave an empty array rather
 		/// than null.
 		/// </summary>
-		public static modClassInfo.ClassInfo[] gClassInfo;
-		public static modClassInfo.AssignmentInfo[] gAssignmentInfo;
+		public static ClassInfo[] gClassInfo;
+		public static AssignmentInfo[] gAssignmentInfo;
 		/// <summary>
 		/// Index into gClassInfo set by ClassDetails. -1 means no selection.
 		/// </summary>

@@ -19,18 +19,15 @@ namespace Student_Assignment_Tracker
 				cbobox.Items.Clear();
 				if (modClassInfo.gClassInfo != null)
 				{
-					int first = 0;
-					int num = modClassInfo.gClassInfo.Length - 1;
-					for (int i = first; i <= num; i++)
+					for (int i = 0; i < modClassInfo.gClassInfo.Length; i++)
 					{
 						cbobox.Items.Add(modClassInfo.gClassInfo[i].strSectionNumber);
 					}
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show(ex.Message);
 				ProjectData.ClearProjectError();
 			}
@@ -45,18 +42,15 @@ namespace Student_Assignment_Tracker
 				lstbox.Items.Add("*");
 				if (modClassInfo.gClassInfo != null)
 				{
-					int first = 0;
-					int num = modClassInfo.gClassInfo.Length - 1;
-					for (int i = first; i <= num; i++)
+					for (int i = 0; i < modClassInfo.gClassInfo.Length; i++)
 					{
 						lstbox.Items.Add(modClassInfo.gClassInfo[i].strSectionNumber);
 					}
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show(ex.Message);
 				ProjectData.ClearProjectError();
 			}
@@ -74,32 +68,30 @@ namespace Student_Assignment_Tracker
 					lstbox.Items.Clear();
 					if (modClassInfo.gAssignmentInfo != null)
 					{
-						bool flag;
+						bool filterByClass;
 						// Comparing with (object)"*" tests reference identity. It matches only the
 						// literal "*" that reloadClassListbox inserts, and works because literals
 						// are interned.
 						if (selectedClass.SelectedItem == null | selectedClass.SelectedItem == (object)"*")
 						{
-							flag = false;
+							filterByClass = false;
 						}
 						else
 						{
-							flag = true;
+							filterByClass = true;
 						}
-						bool flag2;
+						bool filterByType;
 						if (selectedType.SelectedItem == null | selectedType.SelectedItem == (object)"*")
 						{
-							flag2 = false;
+							filterByType = false;
 						}
 						else
 						{
-							flag2 = true;
+							filterByType = true;
 						}
-						if (flag && flag2)
+						if (filterByClass && filterByType)
 						{
-							int first = 0;
-							int num = modClassInfo.gAssignmentInfo.Length - 1;
-							for (int i = first; i <= num; i++)
+							for (int i = 0; i < modClassInfo.gAssignmentInfo.Length; i++)
 							{
 								// The non-short-circuit & still evaluates both comparisons on
 								// every record.
@@ -109,46 +101,39 @@ namespace Student_Assignment_Tracker
 								}
 							}
 						}
-						else if (flag2)
+						else if (filterByType)
 						{
-							int first2 = 0;
-							int num2 = modClassInfo.gAssignmentInfo.Length - 1;
-							for (int j = first2; j <= num2; j++)
+							for (int i = 0; i < modClassInfo.gAssignmentInfo.Length; i++)
 							{
-								if (Operators.CompareString(modClassInfo.gAssignmentInfo[j].strType, selectedType.SelectedItem.ToString(), false) == 0)
+								if (Operators.CompareString(modClassInfo.gAssignmentInfo[i].strType, selectedType.SelectedItem.ToString(), false) == 0)
 								{
-									lstbox.Items.Add("(" + modClassInfo.gAssignmentInfo[j].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[j].strAssignmentTitle);
+									lstbox.Items.Add("(" + modClassInfo.gAssignmentInfo[i].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[i].strAssignmentTitle);
 								}
 							}
 						}
-						else if (flag)
+						else if (filterByClass)
 						{
-							int first3 = 0;
-							int num3 = modClassInfo.gAssignmentInfo.Length - 1;
-							for (int k = first3; k <= num3; k++)
+							for (int i = 0; i < modClassInfo.gAssignmentInfo.Length; i++)
 							{
-								if (Operators.CompareString(modClassInfo.gAssignmentInfo[k].strClass, selectedClass.SelectedItem.ToString(), false) == 0)
+								if (Operators.CompareString(modClassInfo.gAssignmentInfo[i].strClass, selectedClass.SelectedItem.ToString(), false) == 0)
 								{
-									lstbox.Items.Add("(" + modClassInfo.gAssignmentInfo[k].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[k].strAssignmentTitle);
+									lstbox.Items.Add("(" + modClassInfo.gAssignmentInfo[i].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[i].strAssignmentTitle);
 								}
 							}
 						}
 						else
 						{
-							int first4 = 0;
-							int num4 = modClassInfo.gAssignmentInfo.Length - 1;
-							for (int l = first4; l <= num4; l++)
+							for (int i = 0; i < modClassInfo.gAssignmentInfo.Length; i++)
 							{
-								lstbox.Items.Add("(" + modClassInfo.gAssignmentInfo[l].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[l].strAssignmentTitle);
+								lstbox.Items.Add("(" + modClassInfo.gAssignmentInfo[i].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[i].strAssignmentTitle);
 							}
 						}
 					}
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show(ex.Message);
 				ProjectData.ClearProjectError();
 			}
@@ -179,11 +164,9 @@ namespace Student_Assignment_Tracker
 				StreamWriter streamWriter = new StreamWriter("Save Files/" + strFileName);
 				if (modClassInfo.gClassInfo != null)
 				{
-					int first = 0;
-					int num = modClassInfo.gClassInfo.Length - 1;
 					checked
 					{
-						for (int i = first; i <= num; i++)
+						for (int i = 0; i < modClassInfo.gClassInfo.Length; i++)
 						{
 							// One class per line as section~name~instructor, the order
 							// ReadFromFileClass expects.
@@ -201,10 +184,9 @@ namespace Student_Assignment_Tracker
 				streamWriter.Close();
 				result = true;
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show("Error Saving\r\n" + ex.Message, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Hand);
 				result = false;
 				ProjectData.ClearProjectError();
@@ -235,7 +217,7 @@ namespace Student_Assignment_Tracker
 					modClassInfo.gClassInfo = null;
 					while (!streamReader.EndOfStream)
 					{
-						string text = streamReader.ReadLine();
+						string line = streamReader.ReadLine();
 						checked
 						{
 							if (modClassInfo.gClassInfo == null)
@@ -251,20 +233,19 @@ namespace Student_Assignment_Tracker
 							// A line needs at least three "~" fields. A shorter line throws
 							// IndexOutOfRange, which the catch reports, and the partly loaded
 							// array stays in gClassInfo.
-							string[] array = text.Split("~".ToCharArray());
-							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strSectionNumber = UnescapeField(array[0]);
-							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strClassName = UnescapeField(array[1]);
-							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strInstructor = UnescapeField(array[2]);
+							string[] fields = line.Split('~');
+							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strSectionNumber = UnescapeField(fields[0]);
+							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strClassName = UnescapeField(fields[1]);
+							modClassInfo.gClassInfo[modClassInfo.gClassInfo.Length - 1].strInstructor = UnescapeField(fields[2]);
 						}
 					}
 					streamReader.Close();
 					result = true;
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show("Error Loading\r\n" + ex.Message, "Loading Failed", MessageBoxButtons.OK, MessageBoxIcon.Hand);
 				result = false;
 				ProjectData.ClearProjectError();
@@ -290,11 +271,9 @@ namespace Student_Assignment_Tracker
 				StreamWriter streamWriter = new StreamWriter("Save Files/" + strFileName);
 				if (modClassInfo.gAssignmentInfo != null)
 				{
-					int first = 0;
-					int num = modClassInfo.gAssignmentInfo.Length - 1;
 					checked
 					{
-						for (int i = first; i <= num; i++)
+						for (int i = 0; i < modClassInfo.gAssignmentInfo.Length; i++)
 						{
 							streamWriter.Write(EscapeField(modClassInfo.gAssignmentInfo[i].strAssignmentTitle));
 							streamWriter.Write("~");
@@ -320,10 +299,9 @@ namespace Student_Assignment_Tracker
 				streamWriter.Close();
 				result = true;
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show("Error Saving\r\n" + ex.Message, "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Hand);
 				result = false;
 				ProjectData.ClearProjectError();
@@ -352,7 +330,7 @@ namespace Student_Assignment_Tracker
 					modClassInfo.gAssignmentInfo = null;
 					while (!streamReader.EndOfStream)
 					{
-						string text = streamReader.ReadLine();
+						string line = streamReader.ReadLine();
 						checked
 						{
 							if (modClassInfo.gAssignmentInfo == null)
@@ -366,27 +344,26 @@ namespace Student_Assignment_Tracker
 							// The field order must match SaveToFileAssignments: title, class,
 							// date, type, possible, received, status, notes. Fewer than eight
 							// fields throws and leaves a partial array.
-							string[] array = text.Split("~".ToCharArray());
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strAssignmentTitle = UnescapeField(array[0]);
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strClass = UnescapeField(array[1]);
+							string[] fields = line.Split('~');
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strAssignmentTitle = UnescapeField(fields[0]);
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strClass = UnescapeField(fields[1]);
 							// The date and the numbers are parsed with the current culture, so a
 							// file saved under a different regional format may fail to load.
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].datDueDate = Conversions.ToDate(array[2]);
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strType = UnescapeField(array[3]);
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].dblPointsPossible = Conversions.ToDouble(array[4]);
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].dblPointsRecieved = Conversions.ToDouble(array[5]);
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strStatus = UnescapeField(array[6]);
-							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strNotes = UnescapeField(array[7]);
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].datDueDate = Conversions.ToDate(fields[2]);
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strType = UnescapeField(fields[3]);
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].dblPointsPossible = Conversions.ToDouble(fields[4]);
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].dblPointsRecieved = Conversions.ToDouble(fields[5]);
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strStatus = UnescapeField(fields[6]);
+							modClassInfo.gAssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1].strNotes = UnescapeField(fields[7]);
 						}
 					}
 					streamReader.Close();
 					result = true;
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show("Error Loading\r\n" + ex.Message, "Loading Failed", MessageBoxButtons.OK, MessageBoxIcon.Hand);
 				result = false;
 				ProjectData.ClearProjectError();
@@ -416,10 +393,9 @@ namespace Student_Assignment_Tracker
 					}
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show(ex.Message);
 				ProjectData.ClearProjectError();
 			}
@@ -430,35 +406,30 @@ namespace Student_Assignment_Tracker
 			{
 				checked
 				{
-					int num = 0;
-					int first = 0;
-					int num2 = modClassInfo.gClassInfo.Length - 1;
-					for (int i = first; i <= num2; i++)
+					int index = 0;
+					for (int i = 0; i < modClassInfo.gClassInfo.Length; i++)
 					{
-						// If no section number matches, num stays 0 and the first class is shifted
-						// out. If several match, the last one is the one removed.
+						// If no section number matches, index stays 0 and the first class is
+						// shifted out. If several match, the last one is the one removed.
 						if (Operators.CompareString(sectionNumber, modClassInfo.gClassInfo[i].strSectionNumber, false) == 0)
 						{
-							num = i;
+							index = i;
 						}
 					}
 					// Shifting every later element down one overwrites the deleted slot. The
 					// trailing copy is then cut off by the resize below.
-					int next = num + 1;
-					int num3 = modClassInfo.gClassInfo.Length - 1;
-					for (int j = next; j <= num3; j++)
+					for (int i = index + 1; i < modClassInfo.gClassInfo.Length; i++)
 					{
-						modClassInfo.gClassInfo[j - 1] = modClassInfo.gClassInfo[j];
+						modClassInfo.gClassInfo[i - 1] = modClassInfo.gClassInfo[i];
 					}
-					// Length - 2 + 1 is Length - 1, e.g. 4 classes become 3. With one class left,
-					// the new length is 0, so the array is empty but not null.
-					modClassInfo.gClassInfo = (modClassInfo.ClassInfo[])Utils.CopyArray(modClassInfo.gClassInfo, new modClassInfo.ClassInfo[modClassInfo.gClassInfo.Length - 2 + 1]);
+					// 4 classes become 3. With one class left, the new length is 0, so the array
+					// is empty but not null.
+					modClassInfo.gClassInfo = (modClassInfo.ClassInfo[])Utils.CopyArray(modClassInfo.gClassInfo, new modClassInfo.ClassInfo[modClassInfo.gClassInfo.Length - 1]);
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show(ex.Message);
 				ProjectData.ClearProjectError();
 			}
@@ -469,34 +440,29 @@ namespace Student_Assignment_Tracker
 			{
 				checked
 				{
-					int num = 0;
-					int first = 0;
-					int num2 = modClassInfo.gAssignmentInfo.Length - 1;
-					for (int i = first; i <= num2; i++)
+					int index = 0;
+					for (int i = 0; i < modClassInfo.gAssignmentInfo.Length; i++)
 					{
 						// An assignment is identified by its displayed text, "(" + short date + ")
 						// " + title. If two records render the same, the last match wins. If none
-						// match, num stays 0 and the first record is removed.
+						// match, index stays 0 and the first record is removed.
 						if (Operators.CompareString(assignment, "(" + modClassInfo.gAssignmentInfo[i].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[i].strAssignmentTitle, false) == 0)
 						{
-							num = i;
+							index = i;
 						}
 					}
-					int next = num + 1;
-					int num3 = modClassInfo.gAssignmentInfo.Length - 1;
-					for (int j = next; j <= num3; j++)
+					for (int i = index + 1; i < modClassInfo.gAssignmentInfo.Length; i++)
 					{
-						modClassInfo.gAssignmentInfo[j - 1] = modClassInfo.gAssignmentInfo[j];
+						modClassInfo.gAssignmentInfo[i - 1] = modClassInfo.gAssignmentInfo[i];
 					}
 					// Same shrink as deleteClass. Five assignments leave four, and one leaves an
 					// empty array rather than null.
-					modClassInfo.gAssignmentInfo = (modClassInfo.AssignmentInfo[])Utils.CopyArray(modClassInfo.gAssignmentInfo, new modClassInfo.AssignmentInfo[modClassInfo.gAssignmentInfo.Length - 2 + 1]);
+					modClassInfo.gAssignmentInfo = (modClassInfo.AssignmentInfo[])Utils.CopyArray(modClassInfo.gAssignmentInfo, new modClassInfo.AssignmentInfo[modClassInfo.gAssignmentInfo.Length - 1]);
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show(ex.Message);
 				ProjectData.ClearProjectError();
 			}
@@ -512,11 +478,9 @@ namespace Student_Assignment_Tracker
 				modClassInfo.intSelectedClass = -1;
 				if (lstbox.SelectedItem != null && Operators.CompareString(lstbox.SelectedItem.ToString(), "*", false) != 0)
 				{
-					int first = 0;
-					int num = modClassInfo.gClassInfo.Length - 1;
 					checked
 					{
-						for (int i = first; i <= num; i++)
+						for (int i = 0; i < modClassInfo.gClassInfo.Length; i++)
 						{
 							// This compares string references, not contents, so a section number
 							// read from a file or typed in usually won't match the list item's
@@ -529,10 +493,9 @@ namespace Student_Assignment_Tracker
 					}
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show(ex.Message);
 				ProjectData.ClearProjectError();
 			}
@@ -548,11 +511,9 @@ namespace Student_Assignment_Tracker
 				modClassInfo.intSelectedAssignment = -1;
 				if (lstbox.SelectedItem != null)
 				{
-					int first = 0;
-					int num = modClassInfo.gAssignmentInfo.Length - 1;
 					checked
 					{
-						for (int i = first; i <= num; i++)
+						for (int i = 0; i < modClassInfo.gAssignmentInfo.Length; i++)
 						{
 							if (Operators.CompareString(lstbox.SelectedItem.ToString(), "(" + modClassInfo.gAssignmentInfo[i].datDueDate.ToShortDateString() + ") " + modClassInfo.gAssignmentInfo[i].strAssignmentTitle, false) == 0)
 							{
@@ -562,10 +523,9 @@ namespace Student_Assignment_Tracker
 					}
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show(ex.Message);
 				ProjectData.ClearProjectError();
 			}
@@ -578,9 +538,7 @@ namespace Student_Assignment_Tracker
 		{
 			checked
 			{
-				int first = 0;
-				int num = modClassInfo.gAssignmentInfo.Length - 1;
-				for (int i = first; i <= num; i++)
+				for (int i = 0; i < modClassInfo.gAssignmentInfo.Length; i++)
 				{
 					if (Operators.CompareString(sectionNumber, modClassInfo.gAssignmentInfo[i].strClass, false) == 0)
 					{

@@ -24,10 +24,9 @@ namespace Student_Assignment_Tracker
 					result = false;
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show(ex.Message);
 				result = true;
 				ProjectData.ClearProjectError();
@@ -45,15 +44,12 @@ namespace Student_Assignment_Tracker
 			{
 				if (modClassInfo.gClassInfo != null)
 				{
-					int first = 0;
-					int num = modClassInfo.gClassInfo.Length - 1;
-					for (int i = first; i <= num; i++)
+					for (int i = 0; i < modClassInfo.gClassInfo.Length; i++)
 					{
 						if (Operators.CompareString(input, modClassInfo.gClassInfo[i].strSectionNumber, false) == 0)
 						{
 							MessageBox.Show("A Class with the section number " + input.ToString() + " already exist, please input another section number.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand);
-							result = true;
-							return result;
+							return true;
 						}
 					}
 					result = false;
@@ -63,10 +59,9 @@ namespace Student_Assignment_Tracker
 					result = false;
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show(ex.Message);
 				result = true;
 				ProjectData.ClearProjectError();
@@ -76,29 +71,19 @@ namespace Student_Assignment_Tracker
 		/// <summary>
 		/// A title must be unique only within its class. The same title under another class passes.
 		/// </summary>
-		public static bool ValidateUniqueAssignmentTitle(string title, string classs)
+		public static bool ValidateUniqueAssignmentTitle(string title, string assignmentClass)
 		{
 			bool result;
 			try
 			{
 				if (modClassInfo.gAssignmentInfo != null)
 				{
-					int first = 0;
-					int num = modClassInfo.gAssignmentInfo.Length - 1;
-					for (int i = first; i <= num; i++)
+					for (int i = 0; i < modClassInfo.gAssignmentInfo.Length; i++)
 					{
-						if (Operators.CompareString(title, modClassInfo.gAssignmentInfo[i].strAssignmentTitle, false) == 0 & Operators.CompareString(classs, modClassInfo.gAssignmentInfo[i].strClass, false) == 0)
+						if (Operators.CompareString(title, modClassInfo.gAssignmentInfo[i].strAssignmentTitle, false) == 0 & Operators.CompareString(assignmentClass, modClassInfo.gAssignmentInfo[i].strClass, false) == 0)
 						{
-							MessageBox.Show(string.Concat(new string[]
-							{
-								"An assignment with the title ",
-								title.ToString(),
-								" already exist for the class ",
-								classs,
-								", please input another name."
-							}), "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand);
-							result = true;
-							return result;
+							MessageBox.Show("An assignment with the title " + title.ToString() + " already exist for the class " + assignmentClass + ", please input another name.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+							return true;
 						}
 					}
 					result = false;
@@ -108,10 +93,9 @@ namespace Student_Assignment_Tracker
 					result = false;
 				}
 			}
-			catch (Exception projectError)
+			catch (Exception ex)
 			{
-				ProjectData.SetProjectError(projectError);
-				Exception ex = projectError;
+				ProjectData.SetProjectError(ex);
 				MessageBox.Show(ex.Message);
 				result = true;
 				ProjectData.ClearProjectError();
