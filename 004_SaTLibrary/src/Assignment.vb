@@ -231,16 +231,15 @@ Public Class Assignment
             Return 1
         End If
 
-        Dim asign As Assignment = TryCast(obj, Assignment)
-        If Not asign Is Nothing Then
-            If Me.Title = asign.Title Then
+        Dim assignment As Assignment = TryCast(obj, Assignment)
+        If Not assignment Is Nothing Then
+            If Me.Title = assignment.Title Then
                 ' Equal titles fall back to comparing runtime type names, so a subclass and an
                 ' Assignment with the same title still get a stable order, while two of the same
                 ' type return 0.
-                Dim retVal As Integer = Me.GetType().Name.CompareTo(asign.GetType.Name)
-                Return retVal
+                Return Me.GetType().Name.CompareTo(assignment.GetType.Name)
             End If
-            Return String.Compare(Me.Title, asign.Title)
+            Return String.Compare(Me.Title, assignment.Title)
         Else
             ' Sorting a list that mixes Assignments with other types fails here.
             Throw New ArgumentException("Object is not an Assignment")

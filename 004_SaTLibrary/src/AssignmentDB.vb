@@ -78,8 +78,8 @@ Public Class AssignmentDB
 
 
             ' Deal with Exception
-        Catch oleDSE As OleDb.OleDbException
-            Throw oleDSE
+        Catch oleDbex As OleDb.OleDbException
+            Throw oleDbex
         Finally
             ' Close connection
             cn.Close()
@@ -230,8 +230,8 @@ Public Class AssignmentDB
                 Return False
             End If
             ' Deal with Exception
-        Catch oleDbe As OleDb.OleDbException
-            Throw oleDbe
+        Catch oleDbex As OleDb.OleDbException
+            Throw oleDbex
 
         Finally
             ' close the connection
@@ -339,8 +339,8 @@ Public Class AssignmentDB
             End If
 
             ' Deal with exception
-        Catch oleDbe As OleDb.OleDbException
-            Throw oleDbe
+        Catch oleDbex As OleDb.OleDbException
+            Throw oleDbex
 
         Finally
             ' Close the connection
@@ -405,8 +405,8 @@ Public Class AssignmentDB
             Return lastAssignmentID
 
             ' Deal with exception
-        Catch OleDBe As OleDb.OleDbException
-            Throw OleDBe
+        Catch oleDbex As OleDb.OleDbException
+            Throw oleDbex
 
         Finally
             ' Close the connection

@@ -8,13 +8,13 @@ Public Class AssignmentList
     ''' Does the same as Fill. Both append the course's assignments, ordered by due date, without
     ''' clearing the list first.
     ''' </summary>
-    Public Sub FillForSectionNumber(ByVal sectionNumber As Course)
+    Public Sub FillForSectionNumber(ByVal course As Course)
 
         ' Create new assignment
         Dim assignment As Assignment
 
         ' Loop through each assignment list based on the course section number and add to assignmentlist
-        For Each assignment In AssignmentDB.GetAssignmentListForSectionNumber(sectionNumber)
+        For Each assignment In AssignmentDB.GetAssignmentListForSectionNumber(course)
             MyBase.Add(assignment)
         Next
 

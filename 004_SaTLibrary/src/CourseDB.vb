@@ -53,10 +53,10 @@ Public Class CourseDB
             dr.Close()
 
             ' Deal with exception
-        Catch oleDNeExc As OleDb.OleDbException
+        Catch oleDbex As OleDb.OleDbException
             ' The OleDbException reaches the caller only after the Finally block has closed the
             ' connection.
-            Throw oleDNeExc
+            Throw oleDbex
 
         Finally
             ' Close connection
@@ -115,8 +115,8 @@ Public Class CourseDB
             dr.Close()
 
             ' Deal with exception
-        Catch oleDNeExc As OleDb.OleDbException
-            Throw oleDNeExc
+        Catch oleDbex As OleDb.OleDbException
+            Throw oleDbex
 
 
         Finally
@@ -301,8 +301,8 @@ Public Class CourseDB
             End If
 
             ' Deal with exception
-        Catch oleDBex As OleDb.OleDbException
-            Throw oleDBex
+        Catch oleDbex As OleDb.OleDbException
+            Throw oleDbex
         Finally
             ' Close the connection
             cn.Close()
